@@ -6,12 +6,21 @@ Imports System.Reflection
 <SetUpFixture>
 Public Class StubServer
     Private Shared server As Process
-    Public Shared ReadOnly Folder As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory,
-        "..", "..", "..", "..", "stubs", "AdxServer", "bin", "Debug", "net48"))
+    Public Shared ReadOnly Folder As String = Path.Combine(RepoRoot, "stubs", "AdxServer", "bin", "Debug", "net48")
+    ''' <summary>What the stub server printed: its log of FUS and fact entries.</summary>
+    Public Shared ReadOnly Output As New List(Of String)
 
     <OneTimeSetUp>
     Public Sub Start()
-        server = Process.Start(New ProcessStartInfo("mono", "AdxServer.exe") With {.WorkingDirectory = Folder, .UseShellExecute = False})
+        server = New Process With {.StartInfo = New ProcessStartInfo("mono", "AdxServer.exe") With {
+            .WorkingDirectory = Folder, .UseShellExecute = False, .RedirectStandardOutput = True}}
+        AddHandler server.OutputDataReceived, Sub(s, e)
+                                                  SyncLock Output
+                                                      Output.Add(e.Data)
+                                                  End SyncLock
+                                              End Sub
+        server.Start()
+        server.BeginOutputReadLine()
         For tries As Integer = 1 To 100
             Try
                 Using client As New TcpClient("127.0.0.1", 8719)
@@ -28,35 +37,65 @@ Public Class StubServer
     Public Sub [Stop]()
         If server IsNot Nothing AndAlso Not server.HasExited Then server.Kill()
     End Sub
+
+    Public Shared Function Logged(text As String) As Boolean
+        SyncLock Output
+            Return Output.Any(Function(line) line IsNot Nothing AndAlso line.Contains(text))
+        End SyncLock
+    End Function
 End Class
 
 ''' <summary>
-''' Closes each message box that the code under test opens, keeping its text, and answers it with
-''' Answer. Use it around the call that may open one.
+''' Answers the modal dialogs that the code under test opens: each message box is closed with
+''' Answer and its text kept; each form given to Handle is handed, once, to its action.
 ''' </summary>
-Public Class MessageBoxes
+Public Class ModalDialogs
     Implements IDisposable
     Public ReadOnly Texts As New List(Of String)
     Public Answer As DialogResult = DialogResult.OK
+    Private ReadOnly answered As New HashSet(Of Form)
+    Private ReadOnly handlers As New Queue(Of KeyValuePair(Of Type, Action(Of Form)))
     Private WithEvents timer As New Timer With {.Interval = 50, .Enabled = True}
 
-    Private Sub Tick(sender As Object, e As EventArgs) Handles timer.Tick
-        For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
-            Texts.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
-            box.DialogResult = Answer
-        Next
+    Public Sub Handle(Of T As Form)(action As Action(Of T))
+        handlers.Enqueue(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) action(CType(f, T))))
     End Sub
 
+    Private Sub Tick(sender As Object, e As EventArgs) Handles timer.Tick
+        Dim open As List(Of Form) = Application.OpenForms.Cast(Of Form)().ToList()
+        For Each box As Form In open.Where(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso Not answered.Contains(f))
+            Texts.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
+            answered.Add(box)
+            box.DialogResult = Answer
+        Next
+        If handlers.Count > 0 AndAlso open.Any(Function(f) f.GetType() Is handlers.Peek().Key AndAlso f.Modal) Then
+            Dim handler As KeyValuePair(Of Type, Action(Of Form)) = handlers.Dequeue()
+            handler.Value.Invoke(open.Last(Function(f) f.GetType() Is handler.Key))
+        End If
+    End Sub
+
+    ''' <summary>Stops answering, and closes every form that the test left open.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
         timer.Dispose()
+        For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            open.Dispose()
+        Next
+        ' A form closed during its own Load leaves a quit message queued, which would end the next
+        ' message loop at once; each test starts without it.
+        Application.DoEvents()
     End Sub
 End Class
 
 Public Module Helpers
-    ''' <summary>A new empty folder under the system's temporary folder.</summary>
-    Public Function NewFolder() As String
+    Public ReadOnly RepoRoot As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
+
+    ''' <summary>A new folder under the system's temporary folder holding copies of the given files.</summary>
+    Public Function NewFolder(ParamArray files As String()) As String
         Dim folder As String = Path.Combine(Path.GetTempPath(), "adxtest-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
+        For Each file As String In files
+            IO.File.Copy(Path.Combine(RepoRoot, file), Path.Combine(folder, Path.GetFileName(file)))
+        Next
         Return folder
     End Function
 
@@ -71,4 +110,13 @@ Public Module Helpers
         ds.ReadXml(file)
         Return ds.Tables(0).Rows(0)(column).ToString()
     End Function
+
+    ''' <summary>Lets the forms handle their messages until the condition holds or ten seconds pass.</summary>
+    Public Sub WaitFor(condition As Func(Of Boolean))
+        Dim deadline As Date = Date.Now.AddSeconds(10)
+        Do Until condition() OrElse Date.Now > deadline
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
 End Module

@@ -6,22 +6,18 @@
 Public Class WSLoginTests
     Private folder As String
     Private form As WSLogin.frmMain
-    Private boxes As MessageBoxes
+    Private boxes As ModalDialogs
 
     <SetUp>
     Public Sub Open()
-        folder = NewFolder()
-        For Each name As String In {"result.xsd", "result.xml", "sendfile.xsd", "sendfile.xml"}
-            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, name), Path.Combine(folder, name))
-        Next
+        folder = NewFolder((From name In {"result.xsd", "result.xml", "sendfile.xsd", "sendfile.xml"} Select "002_WSLogin/src/" & name).ToArray())
         Environment.CurrentDirectory = folder
-        boxes = New MessageBoxes()
+        boxes = New ModalDialogs()
     End Sub
 
     <TearDown>
     Public Sub Close()
         boxes.Dispose()
-        If form IsNot Nothing AndAlso Not form.IsDisposed Then form.Dispose()
         WSLogin.My.MySettings.Default.Reload()
     End Sub
 

@@ -32,7 +32,7 @@ Friend Class frmMain
     Private strDomain As String = ""
     Private strComputerName As String = ""
 
-    Private AnalystDEServer As String = "http://www.fileservice.example/HFileServ.asmx"
+    Private AnalystDEServer As String = My.Settings.OBDELIX_wsfileservice2_HFileServ
 
     Private sendDS As New DataSet
     Private sendFile As String = "sendfile.xml"
@@ -172,6 +172,9 @@ Friend Class frmMain
             strPath = sendfilePath
         End If
 
+        ' sendfile.xml is read before the check-in, so that a failed start can record its status.
+        getSendFiles()
+
         Dim strChkIn As String = ""
 
         Try
@@ -218,7 +221,6 @@ Friend Class frmMain
                 Me.Close()
             End If
 
-            getSendFiles()
             ' Rows(0) throws when sendfile.xml was missing or empty. That lands in the Catch
             ' below, and the form goes on with blank fields.
             If Not IsDBNull(sendDS.Tables(0).Rows(0).Item("useremail")) Then

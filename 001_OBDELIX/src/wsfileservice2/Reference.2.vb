@@ -527,4 +527,38 @@ Namespace wsfileservice2
         End Property
     End Class
     
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>  _
+    Public Delegate Sub WSFileInitializeCompletedEventHandler(ByVal sender As Object, ByVal e As WSFileInitializeCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>  _
+    Public Delegate Sub UploadChunkCompletedEventHandler(ByVal sender As Object, ByVal e As UploadChunkCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>  _
+    Public Delegate Sub chkTestCompletedEventHandler(ByVal sender As Object, ByVal e As chkTestCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>  _
+    Public Delegate Sub chkTestsCompletedEventHandler(ByVal sender As Object, ByVal e As chkTestsCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>  _
+    Public Delegate Sub setDLoadCompletedEventHandler(ByVal sender As Object, ByVal e As setDLoadCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>  _
+    Public Delegate Sub remDLoadCompletedEventHandler(ByVal sender As Object, ByVal e As remDLoadCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>  _
+    Public Delegate Sub MovePHXFileCompletedEventHandler(ByVal sender As Object, ByVal e As MovePHXFileCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>  _
+    Public Delegate Sub sendTestOldCompletedEventHandler(ByVal sender As Object, ByVal e As sendTestOldCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>  _
+    Public Delegate Sub sendTestCompletedEventHandler(ByVal sender As Object, ByVal e As sendTestCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>  _
+    Public Delegate Sub GetOBDELIXFileCompletedEventHandler(ByVal sender As Object, ByVal e As GetOBDELIXFileCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>  _
+    Public Delegate Sub GetOBDELIXFile2CompletedEventHandler(ByVal sender As Object, ByVal e As GetOBDELIXFile2CompletedEventArgs)
+    
 End Namespace
