@@ -12,8 +12,7 @@ Module Program
     Function Main() As Integer
         Dim runner As New NUnitTestAssemblyRunner(New DefaultTestAssemblyBuilder())
         runner.Load(GetType(Program).Assembly, New Dictionary(Of String, Object) From {{"NumberOfTestWorkers", 0}})
-        Dim f As ITestFilter = If(Environment.GetEnvironmentVariable("ONLY") Is Nothing, TestFilter.Empty, TestFilter.FromXml("<filter><or>" & String.Join("", Environment.GetEnvironmentVariable("ONLY").Split(","c).Select(Function(n) "<name re=""1"">" & n & "</name>")) & "</or></filter>"))
-        Dim result As ITestResult = runner.Run(New Listener(), f)
+        Dim result As ITestResult = runner.Run(New Listener(), TestFilter.Empty)
         Console.WriteLine()
         Console.WriteLine(result.PassCount & " passed, " & result.FailCount & " failed")
         Return If(result.FailCount = 0 AndAlso result.PassCount > 0, 0, 1)

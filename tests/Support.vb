@@ -54,12 +54,13 @@ Public Class ModalDialogs
     Public ReadOnly Texts As New List(Of String)
     Public Answer As DialogResult = DialogResult.OK
     Private ReadOnly answered As New HashSet(Of Form)
-    Private ReadOnly handlers As New Queue(Of KeyValuePair(Of Type, Action(Of Form)))
+    Private ReadOnly handlers As New Queue(Of KeyValuePair(Of String, Action(Of Form)))
     Private WithEvents timer As New Timer With {.Interval = 50, .Enabled = True}
 
     Public Sub Handle(Of T As Form)(action As Action(Of T))
-        handlers.Enqueue(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) action(CType(f, T))))
+        handlers.Enqueue(New KeyValuePair(Of String, Action(Of Form))(GetType(T).Name, Sub(f) action(CType(f, T))))
     End Sub
+
 
     Private Sub Tick(sender As Object, e As EventArgs) Handles timer.Tick
         Dim open As List(Of Form) = Application.OpenForms.Cast(Of Form)().ToList()
@@ -68,9 +69,12 @@ Public Class ModalDialogs
             answered.Add(box)
             box.DialogResult = Answer
         Next
-        If handlers.Count > 0 AndAlso open.Any(Function(f) f.GetType() Is handlers.Peek().Key AndAlso f.Modal) Then
-            Dim handler As KeyValuePair(Of Type, Action(Of Form)) = handlers.Dequeue()
-            handler.Value.Invoke(open.Last(Function(f) f.GetType() Is handler.Key))
+        If handlers.Count > 0 AndAlso open.Any(Function(f) f.GetType().Name = handlers.Peek().Key AndAlso f.Modal) Then
+            Dim handler As KeyValuePair(Of String, Action(Of Form)) = handlers.Dequeue()
+            Dim target As Form = open.Last(Function(f) f.GetType().Name = handler.Key)
+            ' Run from the message queue, not inside this tick, so that ticks go on while the
+            ' action waits on a dialog of its own.
+            target.BeginInvoke(handler.Value, target)
         End If
     End Sub
 

@@ -114,6 +114,7 @@ Public Class C1FlexGrid
         End Get
         Set(value As Integer)
             If value < 1 Then
+                CurrentCell = Nothing
                 ClearSelection()
             Else
                 MyBase.Rows(value - 1).Selected = True
@@ -133,6 +134,16 @@ Public Class C1FlexGrid
             AllowSorting = sorting
         End Set
     End Property
+
+    ''' <summary>
+    ''' A DataGridView selects its first row when its window is made; this grid, like FlexGrid in
+    ''' ListBox mode, keeps the selection it had.
+    ''' </summary>
+    Protected Overrides Sub OnHandleCreated(e As EventArgs)
+        Dim selected As Boolean = SelectedRows.Count > 0
+        MyBase.OnHandleCreated(e)
+        If Not selected Then RowSel = -1
+    End Sub
 
     ''' <summary>Empties every cell, captions included, and keeps the rows.</summary>
     Public Sub Clear()
