@@ -132,17 +132,23 @@ Public Class C1FlexGrid
             Columns.Clear()
             MyBase.DataSource = view
             AllowSorting = sorting
+            RowSel = -1
         End Set
     End Property
 
     ''' <summary>
-    ''' A DataGridView selects its first row when its window is made; this grid, like FlexGrid in
-    ''' ListBox mode, keeps the selection it had.
+    ''' A DataGridView selects its first row when its window is made or its data is bound; this
+    ''' grid, like FlexGrid in ListBox mode, keeps the selection it had.
     ''' </summary>
     Protected Overrides Sub OnHandleCreated(e As EventArgs)
         Dim selected As Boolean = SelectedRows.Count > 0
         MyBase.OnHandleCreated(e)
         If Not selected Then RowSel = -1
+    End Sub
+
+    Protected Overrides Sub OnDataBindingComplete(e As DataGridViewBindingCompleteEventArgs)
+        MyBase.OnDataBindingComplete(e)
+        RowSel = -1
     End Sub
 
     ''' <summary>Empties every cell, captions included, and keeps the rows.</summary>
@@ -203,14 +209,8 @@ Public Class RowCollection
         End Set
     End Property
 
+    ''' <summary>Kept only: Mono's DataGridView draws no text in rows as low as the designer's 17.</summary>
     Public Property DefaultSize As Integer
-        Get
-            Return grid.RowTemplate.Height
-        End Get
-        Set(value As Integer)
-            grid.RowTemplate.Height = value
-        End Set
-    End Property
 
     ''' <summary>Adds count empty rows at the end.</summary>
     Public Sub Add(count As Integer)
