@@ -8,31 +8,31 @@ Public Class HFileServ
     End Sub
 
     ''' <summary>Starts an upload under the destination name; a new one replaces an older one.</summary>
-    Public Function WSFileInitialize(Init As WSFileInit) As WSFileInitResponse
+    Public Function WSFileInitialize(Init As WSFileInit) As UploadReply
         If Init Is Nothing OrElse String.IsNullOrEmpty(Init.FileName) Then
-            Return New WSFileInitResponse With {.Message = "No file name was given."}
+            Return New UploadReply With {.Message = "No file name was given."}
         End If
         store.Uploads.RemoveAll(Function(u) u.Name = Init.FileName)
         Dim upload As New StubUpload With {.Name = Init.FileName, .ChunkCount = Init.ChunkCount,
             .DataPath = Path.Combine(store.UploadFolder, Guid.NewGuid().ToString("N") & "-" & StubStore.BareName(Init.FileName))}
         File.WriteAllBytes(upload.DataPath, New Byte() {})
         store.Uploads.Add(upload)
-        Return New WSFileInitResponse With {.Accepted = True, .Message = "Ready"}
+        Return New UploadReply With {.Accepted = True, .Message = "Ready"}
     End Function
 
     ''' <summary>Appends the next chunk; a chunk for an unknown upload, or out of order, is refused.</summary>
-    Public Function UploadChunk(Chunk As WSFileChunk) As WSFileUploadChunkResponse
+    Public Function UploadChunk(Chunk As WSFileChunk) As UploadReply
         Dim upload As StubUpload = Nothing
         If Chunk IsNot Nothing Then upload = store.Uploads.FirstOrDefault(Function(u) u.Name = Chunk.FileName)
-        If upload Is Nothing Then Return New WSFileUploadChunkResponse With {.Message = "No upload was started for this file."}
+        If upload Is Nothing Then Return New UploadReply With {.Message = "No upload was started for this file."}
         If Chunk.ChunkNumber <> upload.Received Then
-            Return New WSFileUploadChunkResponse With {.Message = "Chunk " & Chunk.ChunkNumber & " came out of order."}
+            Return New UploadReply With {.Message = "Chunk " & Chunk.ChunkNumber & " came out of order."}
         End If
         Using stream As New FileStream(upload.DataPath, FileMode.Append)
             If Chunk.Data IsNot Nothing Then stream.Write(Chunk.Data, 0, Chunk.Data.Length)
         End Using
         upload.Received += 1
-        Return New WSFileUploadChunkResponse With {.Accepted = True, .Message = "Received"}
+        Return New UploadReply With {.Accepted = True, .Message = "Received"}
     End Function
 
     ''' <summary>

@@ -50,8 +50,9 @@ Public Class WSFileInit
     Public ChunkCount As Integer
 End Class
 
+''' <summary>WSFileInitResponse and WSFileUploadChunkResponse, which hold the same members.</summary>
 <XmlType("WSFileInitResponse", [Namespace]:="http://tempuri.org/HookExchange/HFileServ")>
-Public Class WSFileInitResponse
+Public Class UploadReply
     Public Accepted As Boolean
     Public Message As String
 End Class
@@ -61,10 +62,4 @@ Public Class WSFileChunk
     Public FileName As String
     Public ChunkNumber As Integer
     <XmlElement(DataType:="base64Binary")> Public Data As Byte()
-End Class
-
-<XmlType("WSFileUploadChunkResponse", [Namespace]:="http://tempuri.org/HookExchange/HFileServ")>
-Public Class WSFileUploadChunkResponse
-    Public Accepted As Boolean
-    Public Message As String
 End Class
