@@ -10,7 +10,7 @@ Public Class OBDELIXReceiveTests
         user = NewUser()
         Dim random As New Random()
         For Each name As String In names
-            sent(name) = New Byte(1233) {}
+            sent(name) = New Byte(If(name.StartsWith("short"), 4, 1233)) {}
             random.NextBytes(sent(name))
             SendThroughStub("bob@example.com", user, name, sent(name), If(name.StartsWith("keep"), Date.Today.AddDays(5), Nothing))
         Next
@@ -47,10 +47,10 @@ Public Class OBDELIXReceiveTests
 
     <Test>
     Public Sub ReceiveSavesTheSelectedFilesByteForByteAndMovesKeptOnesToSaved()
-        StartWithFiles("keep.bin", "once.bin")
+        StartWithFiles("keep.bin", "once.bin", "short.bin")
         Login(user, "pw")
         form.cbCloseWin.Checked = False
-        SelectRows(form.fgNew, 1, 2)
+        SelectRows(form.fgNew, 1, 2, 3)
         form.btnSend.PerformClick()
         For Each name As String In sent.Keys
             Assert.That(File.ReadAllBytes(Path.Combine(folder, "downloads", name)), [Is].EqualTo(sent(name)))

@@ -107,6 +107,7 @@ Public Class OBDELIXStartTests
         Start()
         Assert.That(dialogs.Texts.First(), Does.StartWith("Required OBDELIX files are not available."))
         Assert.That(Sendfile("status"), [Is].EqualTo("startup issue"))
+        Assert.That(form.Visible, [Is].False)
     End Sub
 
     <Test>

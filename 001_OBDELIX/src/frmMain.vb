@@ -219,6 +219,7 @@ Friend Class frmMain
                 MsgBox("Required OBDELIX files are not available.  Please re-install. " & abpath, MsgBoxStyle.Information, "Analyst Data Exchange Startup")
                 updateSendFile("startup issue", "", "")
                 Me.Close()
+                Exit Sub
             End If
 
             ' Rows(0) throws when sendfile.xml was missing or empty. That lands in the Catch

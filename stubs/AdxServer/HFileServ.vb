@@ -57,7 +57,8 @@ Public Class HFileServ
 
     ''' <summary>
     ''' One of eleven chunks of a file sent to strLogin: chunks 0 to 9 hold tbytes \ 10 bytes and
-    ''' chunk 10 the rest. A refused request has tbytes 0.
+    ''' chunk 10 the rest. A file under 10 bytes comes whole in chunk 0, the others empty. A
+    ''' refused request has tbytes 0.
     ''' </summary>
     Public Function GetOBDELIXFile2(strLogin As String, strInputPW As String, FChunk As Integer, fid As Integer) As cLFile
         Dim user As StubUser = store.FindUser(strLogin)
@@ -66,10 +67,11 @@ Public Class HFileServ
             Return New cLFile With {.fbytes = New Byte() {}}
         End If
         Dim data As Byte() = File.ReadAllBytes(f.DataPath)
-        Dim size As Integer = data.Length \ 10
-        Dim count As Integer = If(FChunk < 10, size, data.Length - 10 * size)
+        Dim size As Integer = If(data.Length < 10, data.Length, data.Length \ 10)
+        Dim start As Integer = Math.Min(FChunk * size, data.Length)
+        Dim count As Integer = If(FChunk < 10, Math.Min(size, data.Length - start), data.Length - start)
         Dim part(count - 1) As Byte
-        Array.Copy(data, FChunk * size, part, 0, count)
+        Array.Copy(data, start, part, 0, count)
         Return New cLFile With {.tbytes = data.Length, .bbytes = count, .fbytes = part}
     End Function
 

@@ -151,6 +151,22 @@ Public Class C1FlexGrid
         RowSel = -1
     End Sub
 
+    ''' <summary>
+    ''' Under Mono, a click on a bound grid first moves the data's position, and that move clears
+    ''' the selection. The position is moved here first, with the selection kept, so that the click
+    ''' then selects as in an unbound grid: a click selects one row, Ctrl+click adds or removes one.
+    ''' </summary>
+    Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+        Dim row As Integer = HitTest(e.X, e.Y).RowIndex
+        If view IsNot Nothing AndAlso row >= 0 Then
+            Dim kept As List(Of DataGridViewRow) = SelectedRows.Cast(Of DataGridViewRow)().ToList()
+            BindingContext(view).Position = row
+            ClearSelection()
+            kept.ForEach(Sub(r) r.Selected = True)
+        End If
+        MyBase.OnMouseDown(e)
+    End Sub
+
     ''' <summary>Empties every cell, captions included, and keeps the rows.</summary>
     Public Sub Clear()
         For Each column As DataGridViewColumn In Columns
