@@ -94,6 +94,25 @@ Public Class WSLoginTests
         Assert.That(FirstRow(Path.Combine(folder, "result.xml"), "error"), [Is].EqualTo(reason))
     End Sub
 
+    ''' <summary>The adxchg client whose project check-in fails as a service that is down does.</summary>
+    Private Class CheckInFails
+        Inherits WSLogin.ADXws.adxchg
+        Protected Overrides Function GetWebResponse(request As Net.WebRequest) As Net.WebResponse
+            If request.Headers("SOAPAction").Contains("projChkIn") Then Throw New Net.WebException("The operation has timed out.")
+            Return MyBase.GetWebResponse(request)
+        End Function
+    End Class
+
+    <Test>
+    Public Sub GoodLoginWhoseCheckInFailsWritesFailedAndCloses()
+        Start()
+        SetField(form, "ADXcon", New CheckInFails())
+        Login("ann@example.com", "annpw")
+        Assert.That(FirstRow(Path.Combine(folder, "result.xml"), "status"), [Is].EqualTo("failed"))
+        Assert.That(FirstRow(Path.Combine(folder, "result.xml"), "error"), [Is].EqualTo("The operation has timed out."))
+        Assert.That(form.IsDisposed, [Is].True)
+    End Sub
+
     <Test>
     Public Sub CancelWritesCancelAndCloses()
         Start()

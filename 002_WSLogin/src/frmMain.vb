@@ -14,7 +14,8 @@ Public Class frmMain
             Dim ln As String = Command()
             ' Text before the first slash is the folder for the local files, and text after it may
             ' name the project. For example, "C:\data /p Alpha" gives appPath "C:\data" and
-            ' projname "Alpha". A leading slash falls to the Else branch.
+            ' projname "Alpha". A leading slash falls to the Else branch, which drops it, so
+            ' "/p Alpha" also gives "Alpha".
             If ln.IndexOf("/") > 0 Then
                 Dim param() As String = ln.Split("/"c)
                 appPath = Trim(param(0))
@@ -22,7 +23,7 @@ Public Class frmMain
                     projname = param(1).Substring(2)
                 End If
             Else
-                projname = Command()
+                projname = Command().TrimStart("/"c)
                 If projname.StartsWith("p ") Then
                     projname = projname.Substring(2)
                 End If
@@ -112,9 +113,13 @@ Public Class frmMain
         dsRet.ReadXmlSchema(appPath & "\result.xsd")
         dsRet.ReadXml(appPath & "\result.xml")
         Dim cRet As New ADXws.cReturn
-        cRet = ADXcon.projChkIn(projname, obdelixLogin, strComputerName)
-        ' An id of 0 is a failure. A nonzero id succeeds only when the text is exactly "Access
-        ' granted".
+        Try
+            cRet = ADXcon.projChkIn(projname, obdelixLogin, strComputerName)
+        Catch excp As Exception
+            cRet.text = excp.Message
+        End Try
+        ' An id of 0 is a failure, as is a check-in that throws: its id stays 0 and its message
+        ' is the error. A nonzero id succeeds only when the text is exactly "Access granted".
         If cRet.id = 0 Then
             If projname.Length = 0 Then
                 cRet.text &= " No OBDELIX Project was defined."
@@ -163,7 +168,7 @@ Public Class frmMain
         Else
             ' The cursor is reset first so the message box does not appear under the wait cursor.
             Me.Cursor = Cursors.Default
-            MsgBox("Send file was not found: " & System.Environment.CurrentDirectory(), MsgBoxStyle.Information, "AnalystDE Send File")
+            MsgBox("Send file was not found: " & appPath, MsgBoxStyle.Information, "AnalystDE Send File")
         End If
     End Sub
 End Class
