@@ -86,6 +86,19 @@ Public Class OBDELIXReceiveTests
     End Sub
 
     <Test>
+    Public Sub ReceiveThatCannotSaveTheFileFailsAndLeavesItNew()
+        StartWithFiles("taken.bin")
+        Directory.CreateDirectory(Path.Combine(folder, "downloads", "taken.bin"))
+        Login(user, "pw")
+        SelectRows(form.fgNew, 1)
+        form.btnSend.PerformClick()
+        Assert.That(form.lbCurStatus.Text, [Is].EqualTo("One or more selected files failed to download."))
+        Assert.That(Sendfile("status"), [Is].EqualTo("failed"))
+        Dim listed As DataTable = New OBDELIX.wsfileservice1.adxchg().chkInUser2(user, "", "", "").Tables(0)
+        Assert.That(listed.Rows(0)("dnloaddate"), [Is].EqualTo(DBNull.Value))
+    End Sub
+
+    <Test>
     Public Sub SelectAllAndUnselectAll()
         StartWithFiles("a.bin", "b.bin")
         Login(user, "pw")

@@ -114,6 +114,8 @@ Friend Class TabControlEx
             If Not TabPages.Item(e.Index).ImageIndex = -1 Then
                 ImageList.Draw(e.Graphics, System.Convert.ToInt32(_TabRect.Left) + iLeftOffset, System.Convert.ToInt32(_TabRect.Top) + iTopOffset, TabPages.Item(e.Index).ImageIndex)
             End If
+            _BackgroundBrush.Dispose()
+            sf.Dispose()
         Catch ex As Exception
         End Try
     End Sub

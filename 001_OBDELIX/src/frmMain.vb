@@ -322,12 +322,14 @@ Friend Class frmMain
         fgNew.Rows.Count = 1
         fgSaved.Rows.Count = 1
         Try
-            ' If this call throws, tds keeps the dataset from the previous call, and the Finally
-            ' block below lists that.
+            ' If this call throws, the dataset from the previous call is dropped, so the Finally
+            ' block below lists nothing and shows the service as not available.
             tds = ADXcon.chkInUser2(email, strUserName, strDomain, strComputerName)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "Analyst Data Exchange Checkin")
             wsAvail = False
+            tds = New DataSet
+            testsAvail = 0
         Finally
             ' One row can be a marker instead of a file. An addfrom of "None found" means there
             ' are no files, and an addfrom starting with "Error" is a service message to show. In
@@ -465,7 +467,7 @@ Friend Class frmMain
                         fgNew.Rows(cpubStatus).Item(1) = strSender
                         fgNew.Rows(cpubStatus).Item(2) = strCall
                         If strUpldDate.Length > 0 Then
-                            If IsDBNull(UpldDate) Then
+                            If UpldDate = Nothing Then
                                 fgNew.Rows(cpubStatus).Item(3) = strUpldDate
                             Else
                                 fgNew.Rows(cpubStatus).Item(3) = UpldDate
@@ -491,7 +493,7 @@ Friend Class frmMain
                                     fgSaved.Rows(cntSentStatus).Item(0) = fid
                                     fgSaved.Rows(cntSentStatus).Item(1) = strSender
                                     fgSaved.Rows(cntSentStatus).Item(2) = strCall
-                                    If strUpldDate.Length > 0 Then
+                                    If strUpldDate.Length > 0 And UpldDate <> Nothing Then
                                         fgSaved.Rows(cntSentStatus).Item(3) = UpldDate
                                     Else
                                         fgSaved.Rows(cntSentStatus).Item(3) = strUpldDate
@@ -1240,18 +1242,24 @@ Friend Class frmMain
                 filename = Format(dt, "yyyyMMddHHmmss") & ".zip"
             End If
 
-            ' Write2File returns the full saved path, or "" when the file could not be written.
+            ' Write2File returns the full saved path, or "" when the file could not be written;
+            ' then the download fails below and the file is not marked as downloaded.
             strPath2 = Write2File(filename, dPath, bytebuffer)
-            getDownload.id = 1
-            getDownload.text = filename
-            btnSend.Enabled = True
-            btnExit.Enabled = True
-            updateSendFile("received", strPath2, filename)
-            Dim sRet As New wsfileservice2.cReturn
-            sRet = HXcon.setDLoad(strEadd, fid)
+            If strPath2.Length = 0 Then
+                errstr = "Error: The file could not be saved: " & dPath & filename
+                strPath2 = errstr
+            Else
+                getDownload.id = 1
+                getDownload.text = filename
+                btnSend.Enabled = True
+                btnExit.Enabled = True
+                updateSendFile("received", strPath2, filename)
+                Dim sRet As New wsfileservice2.cReturn
+                sRet = HXcon.setDLoad(strEadd, fid)
 
-            ' The result of setDLoad is not acted on; the download is reported as done either way.
-            If sRet.id = 0 Then
+                ' The result of setDLoad is not acted on; the download is reported as done either way.
+                If sRet.id = 0 Then
+                End If
             End If
 
         Else
@@ -1377,10 +1385,11 @@ Friend Class frmMain
 
         Catch objException As Exception
             Write2File = ""
+            Return Write2File
         Finally
             If objFS IsNot Nothing Then objFS.Close()
         End Try
-        ' This overrides the "" set in the Catch; the checks below decide the final result.
+        ' Reached only when the write did not throw; the checks below decide the final result.
         Write2File = strFilePath
 
         Dim fcheck2 As New FileInfo(strFilePath)
