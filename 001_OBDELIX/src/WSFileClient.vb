@@ -17,9 +17,9 @@ Friend Class WSFileClient
     ''' <summary>Raised instead of Uploaded when a call fails; nothing more is sent.</summary>
     Friend Event Exception(ByVal sender As Object, ByVal e As WSFileExceptionEventArgs)
 
-    Friend Property ChunkSizex As Integer
+    Friend Property ChunkSize As Integer
     Friend Property DestinationFileName As String
-    Friend Property SourceStreamx As IO.Stream
+    Friend Property SourceStream As IO.Stream
     Friend Property State As State = State.Dormant
     Friend Property URL As String
 
@@ -39,8 +39,8 @@ Friend Class WSFileClient
         Try
             Dim service As New wsfileservice2.HFileServ()
             service.Url = URL
-            Dim total As Long = SourceStreamx.Length
-            Dim chunks As Integer = CInt((total + ChunkSizex - 1) \ ChunkSizex)
+            Dim total As Long = SourceStream.Length
+            Dim chunks As Integer = CInt((total + ChunkSize - 1) \ ChunkSize)
             context.Post(Sub() RaiseEvent Uploading(Me, EventArgs.Empty), Nothing)
             Dim init As New wsfileservice2.WSFileInit()
             init.FileName = DestinationFileName
@@ -50,10 +50,10 @@ Friend Class WSFileClient
             If Not started.Accepted Then Throw New InvalidOperationException(started.Message)
             State = State.Sending
             For n As Integer = 1 To chunks
-                Dim bytes(CInt(Math.Min(ChunkSizex, total - (n - 1) * CLng(ChunkSizex))) - 1) As Byte
+                Dim bytes(CInt(Math.Min(ChunkSize, total - (n - 1) * CLng(ChunkSize))) - 1) As Byte
                 Dim read As Integer = 0
                 Do While read < bytes.Length
-                    read += SourceStreamx.Read(bytes, read, bytes.Length - read)
+                    read += SourceStream.Read(bytes, read, bytes.Length - read)
                 Loop
                 Dim e As New SendEventArgs(n, chunks, bytes)
                 context.Send(Sub() RaiseEvent Sending(Me, e), Nothing)

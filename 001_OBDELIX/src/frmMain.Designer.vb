@@ -756,9 +756,9 @@ Partial Class frmMain
         '
         'WsFileClient1
         '
-        Me.WsFileClient1.ChunkSizex = 20000
+        Me.WsFileClient1.ChunkSize = 20000
         Me.WsFileClient1.DestinationFileName = Nothing
-        Me.WsFileClient1.SourceStreamx = Nothing
+        Me.WsFileClient1.SourceStream = Nothing
         Me.WsFileClient1.State = State.Dormant
         Me.WsFileClient1.URL = Nothing
         '

@@ -710,9 +710,9 @@ Friend Class frmMain
             ' Exception enables it again.
             With WsFileClient1
                 sendfileInProgress = True
-                .ChunkSizex = 20000
+                .ChunkSize = 20000
                 .URL = AnalystDEServer
-                .SourceStreamx = FileStream
+                .SourceStream = FileStream
                 .DestinationFileName = txtFileName.Text
                 Try
                     .Upload()
