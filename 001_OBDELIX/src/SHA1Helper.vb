@@ -7,17 +7,14 @@ Friend Class SHA1Helper
     ''' </summary>
     Friend Shared Function HashString(ByVal textToHash As String) As String
         ' Use UTF8 encoding to convert string to bytes
-        Dim csp As SHA1CryptoServiceProvider = New SHA1CryptoServiceProvider()
         Dim hash As Byte() = HashBytes(Encoding.UTF8.GetBytes(textToHash))
-        'Clear CryptoServiceProvider
-        csp.Clear()
         ' Convert byte array to base-64 string
         Return Convert.ToBase64String(hash)
     End Function
 
     Friend Shared Function HashBytes(ByVal bytes As Byte()) As Byte()
         Dim csp As SHA1CryptoServiceProvider = New SHA1CryptoServiceProvider()
-        Dim hash As Byte() = (csp.ComputeHash(bytes))
+        Dim hash As Byte() = csp.ComputeHash(bytes)
         'Clear CryptoServiceProvider
         csp.Clear()
         Return hash
