@@ -143,9 +143,9 @@ Friend Class frmMain
         SplashStart.Show()
         SplashStart.Refresh()
 
-        strUserName = SystemInformation.UserName.ToString
-        strDomain = SystemInformation.UserDomainName.ToString
-        strComputerName = SystemInformation.ComputerName.ToString
+        strUserName = SystemInformation.UserName
+        strDomain = SystemInformation.UserDomainName
+        strComputerName = SystemInformation.ComputerName
 
         Dim ws As New System.Net.WebProxy()
         ws.UseDefaultCredentials = True

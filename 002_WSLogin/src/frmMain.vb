@@ -29,9 +29,9 @@ Public Class frmMain
                 End If
             End If
         End If
-        strUserName = System.Windows.Forms.SystemInformation.UserName().ToString()
-        strDomain = System.Windows.Forms.SystemInformation.UserDomainName.ToString()
-        strComputerName = System.Windows.Forms.SystemInformation.ComputerName.ToString()
+        strUserName = System.Windows.Forms.SystemInformation.UserName
+        strDomain = System.Windows.Forms.SystemInformation.UserDomainName
+        strComputerName = System.Windows.Forms.SystemInformation.ComputerName
         Dim result As String = ""
         Dim errstr As String = ""
         Try
