@@ -210,13 +210,13 @@ Friend Class frmMain
         lbCurStatus.Text = ""
         Try
 
-            Dim abpath As String = strPath & "\tests.xsd"
-            Dim fcheck2 As New FileInfo(abpath)
+            Dim testsSchemaPath As String = strPath & "\tests.xsd"
+            Dim fcheck2 As New FileInfo(testsSchemaPath)
             If fcheck2.Exists Then
-                tds.ReadXmlSchema(abpath)
+                tds.ReadXmlSchema(testsSchemaPath)
             Else
                 Me.Cursor = Cursors.Default
-                MsgBox("Required OBDELIX files are not available.  Please re-install. " & abpath, MsgBoxStyle.Information, "Analyst Data Exchange Startup")
+                MsgBox("Required OBDELIX files are not available.  Please re-install. " & testsSchemaPath, MsgBoxStyle.Information, "Analyst Data Exchange Startup")
                 updateSendFile("startup issue", "", "")
                 Me.Close()
                 Exit Sub
