@@ -1175,9 +1175,9 @@ Friend Class frmMain
         Dim strPath2 As String
         Dim errstr As String = ""
 
-        ' A timeout of -1 lets each request wait without limit, so a slow chunk does not abort the
+        ' With no timeout, each request waits as long as needed, so a slow chunk does not abort the
         ' download. The setting stays on HXcon for later calls as well.
-        HXcon.Timeout = -1
+        HXcon.Timeout = System.Threading.Timeout.Infinite
         Dim cnt As Integer
 
         Dim bytebuffer As Byte() = Nothing
